@@ -475,7 +475,7 @@ Public Class Form1
 
     Private Sub P朝一台_PictureBox_台番号_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles P朝一台_PictureBox_台番号.MouseDown
         '台番号
-        x_pri_クリックしたセルの行 = ((MousePosition.Y - (Me.Location.Y + 52 + TabControl1.Location.Y + TabPage1.Location.Y + P朝一台_Panel_台番号.Location.Y)) \ x_pri_セル幅 + P朝一台_VScrollBar1.Value)     'クリックした行を割り出し
+        x_pri_クリックしたセルの行 = e.Y \ x_pri_セル幅     'クリックした行を割り出し
         P朝一台_TextBox_台番号.Text = x_pri_表示する台番号(x_pri_クリックしたセルの行)
         P朝一台_TextBox_台番号.Focus()
         P朝一台_TextBox_台番号.SelectAll()
@@ -666,8 +666,8 @@ Public Class Form1
     Private Sub P朝一台_PictureBox_メイン_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles P朝一台_PictureBox_メイン.MouseDown
         'クリックしたセル（x_pri_クリックしたセルの行、x_pri_クリックしたセルの列）を取得。
 
-        x_pri_クリックしたセルの列 = ((MousePosition.X - (Me.Location.X + 8 + TabControl1.Location.X + TabPage1.Location.X + P朝一台_Panel_台番号.Width + P朝一台_Panel_メイン.Location.X)) \ x_pri_セル幅 + P朝一台_HScrollBar1.Value)
-        x_pri_クリックしたセルの行 = ((MousePosition.Y - (Me.Location.Y + 52 + TabControl1.Location.Y + TabPage1.Location.Y + P朝一台_Panel_メイン.Location.Y)) \ x_pri_セル幅 + P朝一台_VScrollBar1.Value)
+        x_pri_クリックしたセルの列 = e.X \ x_pri_セル幅
+        x_pri_クリックしたセルの行 = e.Y \ x_pri_セル幅
 
         セルの画像_0123456XABCDEFq_gifを表示_sub()
     End Sub
