@@ -84,6 +84,7 @@ Public Class Form1
             x_1行のデータ = System.Text.RegularExpressions.Regex.Replace(x_1行のデータ, "\|\Z", "") '行末の|は削除
             x_1行のデータ = System.Text.RegularExpressions.Regex.Replace(x_1行のデータ, "~\|", "|") '行末に~があったら|に置き換え
             x_1行のデータ = System.Text.RegularExpressions.Regex.Replace(x_1行のデータ, "~\Z", "") '行末の~は削除
+            x_1行のデータ = System.Text.RegularExpressions.Regex.Replace(x_1行のデータ, ";(?=\||\Z)", ";000000@0") 'データが全て消された台は、追加した時と同じ000000@0に戻す
             x_1行のデータ = x_1行のデータ & "|"
         End If
     End Sub
