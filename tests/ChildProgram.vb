@@ -6,7 +6,7 @@ Module ChildProgram
         Dim form As Form1 = Show()
         Console.WriteLine(Machines(form))
         Console.WriteLine(Line(form))
-        Dim column As Integer = Array.IndexOf(CType(Field(form, "x_pri_表示する日付"), Date()), Today) - form.P朝一台_HScrollBar1.Value
+        Dim column As Integer = Array.IndexOf(Dates(form), Today) - form.P朝一台_HScrollBar1.Value
         Console.WriteLine(column >= 0 AndAlso column * 16 < form.P朝一台_Panel_メイン.Width)
         If args.Length = 0 Then Return 0
         If args.Length > 1 Then Type(form, args(1), form.P朝一台_Button_台を追加)

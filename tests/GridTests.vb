@@ -1,15 +1,11 @@
 Public Class GridTests
-    Function DateOf(ByVal form As Form1, ByVal column As Integer) As String
-        Return Format(CType(Field(form, "x_pri_表示する日付"), Date())(column), "yyMMdd")
-    End Function
-
     <Fact>
     Sub ClickChangesTheStateOfTheCellUnderThePointer()
         Dim form As Form1 = Open("101", "102")
         form.P朝一台_VScrollBar1.Value = 1
         Raise(form.P朝一台_VScrollBar1, "OnScroll", New ScrollEventArgs(ScrollEventType.ThumbPosition, 1))
         MouseDown(form.P朝一台_PictureBox_メイン, 300 * 16 + 3, 16 + 3)
-        Assert.Equal("101;000000@0|102;" & DateOf(form, 300) & "@1|", Line(form))
+        Assert.Equal("101;000000@0|102;" & Format(Dates(form)(300), "yyMMdd") & "@1|", Line(form))
     End Sub
 
     <Fact>
@@ -38,12 +34,12 @@ Public Class GridTests
     <Fact>
     Sub YearButtonsShowTheYearBeforeAndAfter()
         Dim form As Form1 = Open("101")
-        Dim first As Date = CType(Field(form, "x_pri_表示する日付"), Date())(0)
+        Dim first As Date = Dates(form)(0)
         MouseDown(form.P朝一台_Button_1年前を表示, 1, 1)
-        Assert.Equal(first.AddYears(-1), CType(Field(form, "x_pri_表示する日付"), Date())(0))
+        Assert.Equal(first.AddYears(-1), Dates(form)(0))
         MouseDown(form.P朝一台_Button_1年後を表示, 1, 1)
         MouseDown(form.P朝一台_Button_1年後を表示, 1, 1)
-        Assert.Equal(first.AddYears(1), CType(Field(form, "x_pri_表示する日付"), Date())(0))
+        Assert.Equal(first.AddYears(1), Dates(form)(0))
     End Sub
 
     <Fact>

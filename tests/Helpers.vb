@@ -81,6 +81,10 @@ Module Helpers
         target.PerformClick()
     End Sub
 
+    Function Dates(ByVal form As Form1) As Date()
+        Return CType(Field(form, "x_pri_表示する日付"), Date())
+    End Function
+
     Function Machines(ByVal form As Form1) As String
         Return String.Join(",", CType(Field(form, "x_pri_表示する台番号"), String()))
     End Function
