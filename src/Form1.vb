@@ -11,7 +11,7 @@ Public Class Form1
     End Sub
 
     'ファイル保存用
-    Dim x_pri_ファイル名 As String = "data.txt" 'ファイル名
+    Dim x_pri_ファイル名 As String = System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "data.txt") 'ファイル名（プログラムのフォルダ）
     Dim x_pri_セル幅 As Integer = 16                '1つのセルの幅（ドット）
 
     'クリックしたところのデータを記録
@@ -362,7 +362,7 @@ Public Class Form1
             PictureBox6.Visible = False
         End If
 
-        If Not System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\" & x_pri_ファイル名) Then
+        If Not System.IO.File.Exists(x_pri_ファイル名) Then
             DataSave_Sub()
         End If
 

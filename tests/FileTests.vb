@@ -5,14 +5,14 @@ Public Class FileTests
         Answer(DialogResult.OK)
         form.P朝一台_Button_保存.PerformClick()
         Assert.Contains("保存しました", Asked.Single())
-        Assert.Equal("101;000000@0|102;000000@0|", File.ReadAllText("data.txt"))
+        Assert.Equal("101;000000@0|102;000000@0|", File.ReadAllText(DataTxt))
     End Sub
 
     <Fact>
     Sub MenuSaveWritesDataTxt()
         Dim form As Form1 = Open("101", "102")
         form.MenuItem7.PerformClick()
-        Assert.Equal("101;000000@0|102;000000@0|", File.ReadAllText("data.txt"))
+        Assert.Equal("101;000000@0|102;000000@0|", File.ReadAllText(DataTxt))
     End Sub
 
     <Fact>
@@ -43,7 +43,7 @@ Public Class FileTests
         Answer(DialogResult.OK)
         form.MenuItem4.PerformClick()
         Assert.Equal("", Machines(form))
-        Assert.Equal("", File.ReadAllText("data.txt"))
+        Assert.Equal("", File.ReadAllText(DataTxt))
     End Sub
 
     <Fact>

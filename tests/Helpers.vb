@@ -27,10 +27,13 @@ Module Helpers
         Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
     End Function
 
-    'Form1 in a new temporary working folder, with machines added through 追加.
-    'Form1_Load reads data.txt only when it stands in the program's own folder, which is the test runner's here: see Child.
+    'data.txt in the program's own folder, which is the test runner's here.
+    Public ReadOnly DataTxt As String = Path.Combine(Application.StartupPath, "data.txt")
+
+    'Form1 in a new temporary working folder with no data.txt, with machines added through 追加.
     Function Open(ByVal ParamArray machines() As String) As Form1
         Directory.SetCurrentDirectory(NewFolder())
+        IO.File.Delete(DataTxt)
         Dim form As Form1 = Show()
         For Each machine As String In machines
             Type(form, machine, form.P朝一台_Button_台を追加)
@@ -38,15 +41,15 @@ Module Helpers
         Return form
     End Function
 
-    'Runs ChildProgram.Main with args in a temporary copy of the output folder (the program beside it) holding data.txt with data
-    '(Nothing: none). Returns its exit code, what it printed and data.txt after it.
+    'Runs ChildProgram.Main with args, started from another folder, in a temporary copy of the output folder (the program beside it)
+    'holding data.txt with data (Nothing: none). Returns its exit code, what it printed and data.txt after it.
     Function Child(ByVal data As String, ByVal ParamArray args() As String) As String()
         Dim folder As String = NewFolder()
         For Each file As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
             IO.File.Copy(file, Path.Combine(folder, Path.GetFileName(file)))
         Next
         If data IsNot Nothing Then IO.File.WriteAllText(Path.Combine(folder, "data.txt"), data)
-        Dim start As New ProcessStartInfo("mono", "Tests.exe " & String.Join(" ", args)) With {.WorkingDirectory = folder, .UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim start As New ProcessStartInfo("mono", Path.Combine(folder, "Tests.exe") & " " & String.Join(" ", args)) With {.WorkingDirectory = NewFolder(), .UseShellExecute = False, .RedirectStandardOutput = True}
         Using run As Process = Process.Start(start)
             Dim printed As String = run.StandardOutput.ReadToEnd()
             Assert.True(run.WaitForExit(60000))
