@@ -625,6 +625,8 @@ Public Class Form1
                 System.Windows.Forms.MessageBox.Show("20文字以内にして下さい。　　　", "入力エラー", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
             ElseIf System.Text.RegularExpressions.Regex.IsMatch(x_新しい台番号, "[;@~\|]") = True Then
                 System.Windows.Forms.MessageBox.Show("「 ; @ ~ | 」 は使用できません。　　　", "入力エラー", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+            ElseIf x_新しい台番号 <> P朝一台_TextBox_台番号.Text And Array.IndexOf(x_pri_表示する台番号, x_新しい台番号) >= 0 Then
+                System.Windows.Forms.MessageBox.Show("既に同じ台番号が使われています。　　　", "入力エラー", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
             Else
                 Exit While
             End If

@@ -93,6 +93,7 @@ Public Class MachineTests
     <Theory>
     <InlineData("123456789012345678901", "20文字以内")>
     <InlineData("2;01", "使用できません")>
+    <InlineData("103", "既に同じ台番号")>
     Sub RenameAsksAgainForAWrongNameAndCancelLeavesIt(ByVal answered As String, ByVal message As String)
         Dim form As Form1 = Open("101", "102", "103")
         Answer(DialogResult.OK, answered)
