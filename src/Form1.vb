@@ -423,7 +423,7 @@ Public Class Form1
         End If
 
         x_1行のデータを作成_sub()
-        x_1行のデータ = System.Text.RegularExpressions.Regex.Replace(x_1行のデータ, "(?<![^\|])" & System.Text.RegularExpressions.Regex.Escape(x_pri_朝一台の2次元DATA(x_台番号_数字, 0)) & ";", "←左右を入れ替える→" & x_pri_朝一台の2次元DATA(x_台番号_数字, 0) & ";")
+        x_1行のデータ = System.Text.RegularExpressions.Regex.Replace(x_1行のデータ, "(?<![^\|])" & System.Text.RegularExpressions.Regex.Escape(x_pri_朝一台の2次元DATA(x_台番号_数字, 0)) & ";", "←左右を入れ替える→" & x_pri_朝一台の2次元DATA(x_台番号_数字, 0).Replace("$", "$$") & ";")
         x_1行のデータ = System.Text.RegularExpressions.Regex.Replace(x_1行のデータ, "([^\|]+\|)←左右を入れ替える→([^\|]+\|)", "$2$1")
         x_pri_朝一台の2次元DATAにデータを入れる_sub()
         x_pri_クリックしたセルの行 = 0
@@ -465,7 +465,7 @@ Public Class Form1
         End If
 
         x_1行のデータを作成_sub()
-        x_1行のデータ = System.Text.RegularExpressions.Regex.Replace(x_1行のデータ, "(?<![^\|])" & System.Text.RegularExpressions.Regex.Escape(x_pri_朝一台の2次元DATA(x_台番号_数字 + 1, 0)) & ";", "←左右を入れ替える→" & x_pri_朝一台の2次元DATA(x_台番号_数字 + 1, 0) & ";")
+        x_1行のデータ = System.Text.RegularExpressions.Regex.Replace(x_1行のデータ, "(?<![^\|])" & System.Text.RegularExpressions.Regex.Escape(x_pri_朝一台の2次元DATA(x_台番号_数字 + 1, 0)) & ";", "←左右を入れ替える→" & x_pri_朝一台の2次元DATA(x_台番号_数字 + 1, 0).Replace("$", "$$") & ";")
         x_1行のデータ = System.Text.RegularExpressions.Regex.Replace(x_1行のデータ, "([^\|]+\|)←左右を入れ替える→([^\|]+\|)", "$2$1")
         x_pri_朝一台の2次元DATAにデータを入れる_sub()
         x_pri_クリックしたセルの行 = 0
@@ -633,7 +633,7 @@ Public Class Form1
         End While
 
         x_1行のデータを作成_sub()
-        x_1行のデータ = System.Text.RegularExpressions.Regex.Replace(x_1行のデータ, "(?<![^\|])" & System.Text.RegularExpressions.Regex.Escape(x_pri_朝一台の2次元DATA(x_台番号_数字, 0)) & ";", x_新しい台番号 & ";")
+        x_1行のデータ = System.Text.RegularExpressions.Regex.Replace(x_1行のデータ, "(?<![^\|])" & System.Text.RegularExpressions.Regex.Escape(x_pri_朝一台の2次元DATA(x_台番号_数字, 0)) & ";", x_新しい台番号.Replace("$", "$$") & ";")
         x_pri_朝一台の2次元DATAにデータを入れる_sub()
         x_pri_クリックしたセルの行 = 0
         x_pri_クリックしたセルの列 = 0
