@@ -17,6 +17,7 @@ Public Class Form1
     'クリックしたところのデータを記録
     Dim x_pri_クリックしたセルの行 As Integer        'クリックしたところの行
     Dim x_pri_クリックしたセルの列 As Integer        'クリックしたところの列
+    Dim x_pri_セルをクリックした As Boolean = False  'セルをクリックして描画する間だけTrue
 
     '日付関係
     Dim x_基準日 As Date             '基準とする日付
@@ -219,7 +220,7 @@ Public Class Form1
         Dim x_月間スロット用_先頭X As Integer
         Dim x_セル描画 As Integer                                           '０オリジン
 
-        If x_pri_クリックしたセルの行 = 0 And x_pri_クリックしたセルの列 = 0 Then
+        If x_pri_セルをクリックした = False Then
             'クリックしていない
             x_セル色_BMP = New System.Drawing.Bitmap(x_pri_セル幅 * x_pri_表示する日付.Length, x_pri_セル幅 * x_pri_表示する台番号.Length) 'プレビュー用イメージBMPにBMPデータを格納
             gr = System.Drawing.Graphics.FromImage(x_セル色_BMP)                                                                                   'プレビュー用イメージBMPに描画する
@@ -672,7 +673,9 @@ Public Class Form1
         x_pri_クリックしたセルの列 = e.X \ x_pri_セル幅
         x_pri_クリックしたセルの行 = e.Y \ x_pri_セル幅
 
+        x_pri_セルをクリックした = True
         セルの画像_0123456XABCDEFq_gifを表示_sub()
+        x_pri_セルをクリックした = False
     End Sub
 
     Private Sub P朝一台_VScrollBar1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles P朝一台_VScrollBar1.Scroll
