@@ -231,7 +231,9 @@ Public Class Form1
                             If Format(x_pri_表示する日付(x_セル描画), "yyMMdd") = x_pri_朝一台の2次元DATA(x_月間スロット用_先頭Y, x_月間スロット用_先頭X).Substring(0, 6) Then
                                 x_gifFilename = "パチンコ攻略データ帳_プロ用_." & x_pri_朝一台の2次元DATA(x_月間スロット用_先頭Y, x_月間スロット用_先頭X).Substring(7, 1) & ".gif"
 
-                                gr.DrawImage(New System.Drawing.Bitmap(x_pri_Assembly.GetManifestResourceStream(x_gifFilename)), x_セル描画 * x_pri_セル幅, x_月間スロット用_先頭Y * x_pri_セル幅)                                                                    '描画
+                                Using x_gifStream As System.IO.Stream = x_pri_Assembly.GetManifestResourceStream(x_gifFilename), x_gif As New System.Drawing.Bitmap(x_gifStream)
+                                    gr.DrawImage(x_gif, x_セル描画 * x_pri_セル幅, x_月間スロット用_先頭Y * x_pri_セル幅)                                                                    '描画
+                                End Using
 
                             End If
                         End If
@@ -240,6 +242,7 @@ Public Class Form1
             Next x_月間スロット用_先頭Y
 
             P朝一台_PictureBox_メイン.SizeMode = PictureBoxSizeMode.AutoSize
+            If Not P朝一台_PictureBox_メイン.Image Is Nothing Then P朝一台_PictureBox_メイン.Image.Dispose() '前の画像を破棄
             P朝一台_PictureBox_メイン.Image = x_セル色_BMP
             gr.Dispose()
         Else
@@ -330,7 +333,9 @@ Public Class Form1
 
             gr = System.Drawing.Graphics.FromImage(P朝一台_PictureBox_メイン.Image)                                                           'プレビュー用イメージBMPに描画する
 
-            gr.DrawImage(New System.Drawing.Bitmap(x_pri_Assembly.GetManifestResourceStream(x_GIFの名前)), x_pri_クリックしたセルの列 * x_pri_セル幅, x_pri_クリックしたセルの行 * x_pri_セル幅)                                  '描画
+            Using x_gifStream As System.IO.Stream = x_pri_Assembly.GetManifestResourceStream(x_GIFの名前), x_gif As New System.Drawing.Bitmap(x_gifStream)
+                gr.DrawImage(x_gif, x_pri_クリックしたセルの列 * x_pri_セル幅, x_pri_クリックしたセルの行 * x_pri_セル幅)                                  '描画
+            End Using
 
             gr.Dispose()
             P朝一台_PictureBox_メイン.Invalidate()
