@@ -132,8 +132,13 @@ Public Class Form1
         Next x_1
 
         P朝一台_PictureBox_台番号.SizeMode = PictureBoxSizeMode.AutoSize
+        If Not P朝一台_PictureBox_台番号.Image Is Nothing Then P朝一台_PictureBox_台番号.Image.Dispose() '前の画像を破棄
         P朝一台_PictureBox_台番号.Image = x_台番号を表示_sub_台番号BMP
         x_台番号を表示_sub_台番号gr.Dispose()
+        x_台番号を表示_sub_台番号Font.Dispose()
+        x_台番号を表示_sub_台番号文字色.Dispose()
+        x_台番号を表示_sub_台番号塗りつぶし色.Dispose()
+        x_台番号を表示_sub_台番号Format.Dispose()
     End Sub
 
     Private Sub 日付を表示_Sub(ByVal x_基準日 As Date)
@@ -205,8 +210,14 @@ Public Class Form1
         Next x_1
 
         P朝一台_PictureBox_日付.SizeMode = PictureBoxSizeMode.AutoSize
+        If Not P朝一台_PictureBox_日付.Image Is Nothing Then P朝一台_PictureBox_日付.Image.Dispose() '前の画像を破棄
         P朝一台_PictureBox_日付.Image = x_表示する日付_sub_日付BMP
         x_表示する日付_sub_日付gr.Dispose()
+        x_表示する日付_sub_日付Font.Dispose()
+        x_表示する日付_sub_日付文字色.Dispose()
+        x_表示する日付_sub_日付文字土色.Dispose()
+        x_表示する日付_sub_日付塗りつぶし色.Dispose()
+        x_表示する日付_sub_日付Format.Dispose()
     End Sub
 
     Private Sub セルの画像_0123456XABCDEFq_gifを表示_sub()
