@@ -799,6 +799,7 @@ Public Class Form1
 
                 Dim x_filename As String = OpenFileDialog1.FileName
                 Dim x_FILE1 As Integer = FreeFile()
+                x_1行のデータ = "" '空のファイルは空のデータ
                 FileOpen(x_FILE1, x_filename, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
                 Do Until EOF(x_FILE1) = True
                     x_1行のデータ = LineInput(x_FILE1)

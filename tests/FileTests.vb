@@ -25,6 +25,11 @@ Public Class FileTests
         form.MenuItem3.PerformClick()
         Assert.Equal("201,202", Machines(form))
         Assert.Equal("201;261201@1~261202@X|202;000000@0|", Line(form))
+        File.WriteAllText(chosen, "")
+        Answer(DialogResult.OK)
+        Answer(DialogResult.OK, chosen, form.OpenFileDialog1)
+        form.MenuItem3.PerformClick()
+        Assert.Equal("", Machines(form))
     End Sub
 
     <Fact>
