@@ -40,23 +40,23 @@ Public Class Form1
         '2次元配列にデータを入れる
 
 
-        Dim x_2 As Integer = 0
+        Dim x_最後の列 As Integer = 0
         '行末の|は削除
         x_1行のデータ = System.Text.RegularExpressions.Regex.Replace(x_1行のデータ, "\|\Z", "")
         Dim x_1行のデータ_SPLIT_1() As String = x_1行のデータ.Split("|")       'x_1行のデータを|で分割
         Dim x_1行のデータ_SPLIT_2() As String
-        Dim x_3 As Integer
-        x_pri_朝一台の2次元DATA = New String(x_1行のデータ_SPLIT_1.Length - 1, x_2) {}
+        Dim x_列 As Integer
+        x_pri_朝一台の2次元DATA = New String(x_1行のデータ_SPLIT_1.Length - 1, x_最後の列) {}
         For x_1 As Integer = 0 To x_1行のデータ_SPLIT_1.Length - 1
             ReDim x_1行のデータ_SPLIT_2(0)
             x_1行のデータ_SPLIT_2 = System.Text.RegularExpressions.Regex.Split(x_1行のデータ_SPLIT_1(x_1), "[;~]")
-            If x_1行のデータ_SPLIT_2.Length - 1 > x_2 Then
-                x_2 = x_1行のデータ_SPLIT_2.Length - 1
-                ReDim Preserve x_pri_朝一台の2次元DATA(x_1行のデータ_SPLIT_1.Length - 1, x_2)
+            If x_1行のデータ_SPLIT_2.Length - 1 > x_最後の列 Then
+                x_最後の列 = x_1行のデータ_SPLIT_2.Length - 1
+                ReDim Preserve x_pri_朝一台の2次元DATA(x_1行のデータ_SPLIT_1.Length - 1, x_最後の列)
             End If
 
-            For x_3 = 0 To x_1行のデータ_SPLIT_2.Length - 1
-                x_pri_朝一台の2次元DATA(x_1, x_3) = x_1行のデータ_SPLIT_2(x_3)
+            For x_列 = 0 To x_1行のデータ_SPLIT_2.Length - 1
+                x_pri_朝一台の2次元DATA(x_1, x_列) = x_1行のデータ_SPLIT_2(x_列)
             Next
 
         Next x_1
@@ -227,30 +227,30 @@ Public Class Form1
         Dim x_セル色_BMP As Bitmap                                          'プレビュー用イメージBMPの型
         Dim gr As Graphics                                                  'プレビュー用イメージBMPに描画
         Dim x_gifFilename As String                                         'gifファイル名
-        Dim x_月間スロット用_先頭Y As Integer
-        Dim x_月間スロット用_先頭X As Integer
+        Dim x_行 As Integer
+        Dim x_データの列 As Integer
         Dim x_セル描画 As Integer                                           '０オリジン
 
         If x_pri_セルをクリックした = False Then
             'クリックしていない
             x_セル色_BMP = New System.Drawing.Bitmap(x_pri_セル幅 * x_pri_表示する日付.Length, x_pri_セル幅 * x_pri_表示する台番号.Length) 'プレビュー用イメージBMPにBMPデータを格納
             gr = System.Drawing.Graphics.FromImage(x_セル色_BMP)                                                                                   'プレビュー用イメージBMPに描画する
-            For x_月間スロット用_先頭Y = 0 To x_pri_朝一台の2次元DATA.GetLength(0) - 1
-                For x_月間スロット用_先頭X = 1 To x_pri_朝一台の2次元DATA.GetLength(1) - 1
+            For x_行 = 0 To x_pri_朝一台の2次元DATA.GetLength(0) - 1
+                For x_データの列 = 1 To x_pri_朝一台の2次元DATA.GetLength(1) - 1
                     For x_セル描画 = 0 To x_pri_表示する日付.Length - 1
-                        If Not x_pri_朝一台の2次元DATA(x_月間スロット用_先頭Y, x_月間スロット用_先頭X) Is Nothing Then
-                            If Format(x_pri_表示する日付(x_セル描画), "yyMMdd") = x_pri_朝一台の2次元DATA(x_月間スロット用_先頭Y, x_月間スロット用_先頭X).Substring(0, 6) Then
-                                x_gifFilename = "パチンコ攻略データ帳_プロ用_." & x_pri_朝一台の2次元DATA(x_月間スロット用_先頭Y, x_月間スロット用_先頭X).Substring(7, 1) & ".gif"
+                        If Not x_pri_朝一台の2次元DATA(x_行, x_データの列) Is Nothing Then
+                            If Format(x_pri_表示する日付(x_セル描画), "yyMMdd") = x_pri_朝一台の2次元DATA(x_行, x_データの列).Substring(0, 6) Then
+                                x_gifFilename = "パチンコ攻略データ帳_プロ用_." & x_pri_朝一台の2次元DATA(x_行, x_データの列).Substring(7, 1) & ".gif"
 
                                 Using x_gifStream As System.IO.Stream = x_pri_Assembly.GetManifestResourceStream(x_gifFilename), x_gif As New System.Drawing.Bitmap(x_gifStream)
-                                    gr.DrawImage(x_gif, x_セル描画 * x_pri_セル幅, x_月間スロット用_先頭Y * x_pri_セル幅)                                                                    '描画
+                                    gr.DrawImage(x_gif, x_セル描画 * x_pri_セル幅, x_行 * x_pri_セル幅)                                                                    '描画
                                 End Using
 
                             End If
                         End If
                     Next x_セル描画
-                Next x_月間スロット用_先頭X
-            Next x_月間スロット用_先頭Y
+                Next x_データの列
+            Next x_行
 
             P朝一台_PictureBox_メイン.SizeMode = PictureBoxSizeMode.AutoSize
             If Not P朝一台_PictureBox_メイン.Image Is Nothing Then P朝一台_PictureBox_メイン.Image.Dispose() '前の画像を破棄
@@ -264,81 +264,81 @@ Public Class Form1
             End If
 
             Dim x_GIFの名前 As String = ""                                  '「.gif」の前の数字　（前の状態を記録）
-            Dim x_gifFile_最後のゲーム数 As Integer                         'クリックしたその行にて最後にデータがある列の数
+            Dim x_最後の列 As Integer                         'クリックしたその行にて最後にデータがある列の数
             Dim x_紐付け As String = Nothing
-            Dim x_月間スロット_書き込み As String = Format(x_pri_表示する日付(x_pri_クリックしたセルの列), "yyMMdd")
-            For x_月間スロット_前 As Integer = 1 To x_pri_朝一台の2次元DATA.GetLength(1) - 1
-                x_gifFile_最後のゲーム数 = x_月間スロット_前
-                If Not x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_月間スロット_前) Is Nothing Then
-                    If x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_月間スロット_前).Substring(7, 1) = "0" Then
+            Dim x_書き込む日付 As String = Format(x_pri_表示する日付(x_pri_クリックしたセルの列), "yyMMdd")
+            For x_データの列 = 1 To x_pri_朝一台の2次元DATA.GetLength(1) - 1
+                x_最後の列 = x_データの列
+                If Not x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_データの列) Is Nothing Then
+                    If x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_データの列).Substring(7, 1) = "0" Then
                         x_紐付け = 0
-                        x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数), "\d\d\d\d\d\d@", x_月間スロット_書き込み & "@")
+                        x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列), "\d\d\d\d\d\d@", x_書き込む日付 & "@")
                         Exit For
                     Else
-                        If x_月間スロット_書き込み = x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_月間スロット_前).Substring(0, 6) Then
-                            x_紐付け = x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_月間スロット_前).Substring(7, 1)
+                        If x_書き込む日付 = x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_データの列).Substring(0, 6) Then
+                            x_紐付け = x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_データの列).Substring(7, 1)
                             Exit For
                         End If
                     End If
                 End If
-            Next x_月間スロット_前
+            Next x_データの列
 
             If x_紐付け = Nothing Then
                 x_紐付け = 0
-                If Not x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) Is Nothing Then
-                    x_gifFile_最後のゲーム数 = x_gifFile_最後のゲーム数 + 1
-                    ReDim Preserve x_pri_朝一台の2次元DATA(x_pri_朝一台の2次元DATA.GetLength(0) - 1, x_gifFile_最後のゲーム数)
+                If Not x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) Is Nothing Then
+                    x_最後の列 = x_最後の列 + 1
+                    ReDim Preserve x_pri_朝一台の2次元DATA(x_pri_朝一台の2次元DATA.GetLength(0) - 1, x_最後の列)
                 End If
-                x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = x_月間スロット_書き込み & "@0"
+                x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = x_書き込む日付 & "@0"
             End If
 
             Select Case x_紐付け
                 Case "1"
                     x_GIFの名前 = "パチンコ攻略データ帳_プロ用_.2.gif"
-                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数), "@1", "@2")
+                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列), "@1", "@2")
                 Case "2"
                     x_GIFの名前 = "パチンコ攻略データ帳_プロ用_.3.gif"
-                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数), "@2", "@3")
+                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列), "@2", "@3")
                 Case "3"
                     x_GIFの名前 = "パチンコ攻略データ帳_プロ用_.4.gif"
-                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数), "@3", "@4")
+                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列), "@3", "@4")
                 Case "4"
                     x_GIFの名前 = "パチンコ攻略データ帳_プロ用_.5.gif"
-                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数), "@4", "@5")
+                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列), "@4", "@5")
                 Case "5"
                     x_GIFの名前 = "パチンコ攻略データ帳_プロ用_.6.gif"
-                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数), "@5", "@6")
+                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列), "@5", "@6")
                 Case "6"
                     x_GIFの名前 = "パチンコ攻略データ帳_プロ用_.X.gif"
-                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数), "@6", "@X")
+                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列), "@6", "@X")
                 Case "X"
                     x_GIFの名前 = "パチンコ攻略データ帳_プロ用_.A.gif"
-                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数), "@X", "@A")
+                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列), "@X", "@A")
                 Case "A"
                     x_GIFの名前 = "パチンコ攻略データ帳_プロ用_.B.gif"
-                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数), "@A", "@B")
+                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列), "@A", "@B")
                 Case "B"
                     x_GIFの名前 = "パチンコ攻略データ帳_プロ用_.C.gif"
-                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数), "@B", "@C")
+                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列), "@B", "@C")
                 Case "C"
                     x_GIFの名前 = "パチンコ攻略データ帳_プロ用_.D.gif"
-                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数), "@C", "@D")
+                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列), "@C", "@D")
                 Case "D"
                     x_GIFの名前 = "パチンコ攻略データ帳_プロ用_.E.gif"
-                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数), "@D", "@E")
+                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列), "@D", "@E")
                 Case "E"
                     x_GIFの名前 = "パチンコ攻略データ帳_プロ用_.F.gif"
-                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数), "@E", "@F")
+                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列), "@E", "@F")
                 Case "F"
                     x_GIFの名前 = "パチンコ攻略データ帳_プロ用_.q.gif"
-                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数), "@F", "@q")
+                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列), "@F", "@q")
                 Case "q"
                     x_GIFの名前 = "パチンコ攻略データ帳_プロ用_.0.gif"
-                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数), "@q", "@0")
-                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = Nothing
+                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列), "@q", "@0")
+                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = Nothing
                 Case "0"
                     x_GIFの名前 = "パチンコ攻略データ帳_プロ用_.1.gif"
-                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_gifFile_最後のゲーム数), "@0", "@1")
+                    x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列) = System.Text.RegularExpressions.Regex.Replace(x_pri_朝一台の2次元DATA(x_pri_クリックしたセルの行, x_最後の列), "@0", "@1")
 
             End Select
 
