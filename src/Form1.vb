@@ -48,7 +48,6 @@ Public Class Form1
         Dim x_列 As Integer
         x_pri_朝一台の2次元DATA = New String(x_1行のデータ_SPLIT_1.Length - 1, x_最後の列) {}
         For x_1 As Integer = 0 To x_1行のデータ_SPLIT_1.Length - 1
-            ReDim x_1行のデータ_SPLIT_2(0)
             x_1行のデータ_SPLIT_2 = System.Text.RegularExpressions.Regex.Split(x_1行のデータ_SPLIT_1(x_1), "[;~]")
             If x_1行のデータ_SPLIT_2.Length - 1 > x_最後の列 Then
                 x_最後の列 = x_1行のデータ_SPLIT_2.Length - 1
@@ -383,9 +382,8 @@ Public Class Form1
             DataSave_Sub()
         End If
 
-        Dim x_filename As String = x_pri_ファイル名
         Dim x_FILE1 As Integer = FreeFile()
-        FileOpen(x_FILE1, x_filename, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+        FileOpen(x_FILE1, x_pri_ファイル名, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
         Do Until EOF(x_FILE1) = True
             x_1行のデータ = LineInput(x_FILE1)
         Loop
@@ -545,7 +543,7 @@ Public Class Form1
         Next x_1
 
         x_1行のデータを作成_sub()
-        x_1行のデータ = x_1行のデータ & "" & P朝一台_TextBox_台番号.Text & ";000000@0|"
+        x_1行のデータ = x_1行のデータ & P朝一台_TextBox_台番号.Text & ";000000@0|"
 
 
         '台番号配列に追加する
@@ -722,13 +720,11 @@ Public Class Form1
     End Sub
 
     Private Sub Button_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles P朝一台_Button_保存.Click
-        Dim x_filename As String
-        x_filename = x_pri_ファイル名
         Dim x_fline1 As Integer
 
         x_1行のデータを作成_sub()
         x_fline1 = FreeFile()
-        FileOpen(x_fline1, x_filename, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
+        FileOpen(x_fline1, x_pri_ファイル名, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
         Print(x_fline1, x_1行のデータ)
         FileClose(x_fline1)
         System.Windows.Forms.MessageBox.Show("保存しました。　　　　", "保存", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
@@ -738,11 +734,9 @@ Public Class Form1
         e.Cancel = False
 
         x_1行のデータを作成_sub()
-        Dim x_filename As String
-        x_filename = x_pri_ファイル名
         Dim x_FILE1_temp As Integer
         x_FILE1_temp = FreeFile()
-        FileOpen(x_FILE1_temp, x_filename, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+        FileOpen(x_FILE1_temp, x_pri_ファイル名, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
         Dim x_last As String = ""
         Do Until EOF(x_FILE1_temp) = True
             x_last = LineInput(x_FILE1_temp)
@@ -767,11 +761,9 @@ Public Class Form1
 
     Private Sub DataSave_Sub()
 
-        Dim x_file_write As String
-        x_file_write = x_pri_ファイル名
         Dim x_fline1 As Integer
         x_fline1 = FreeFile()
-        FileOpen(x_fline1, x_file_write, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
+        FileOpen(x_fline1, x_pri_ファイル名, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
         Print(x_fline1, x_1行のデータ)
         FileClose(x_fline1)
     End Sub
@@ -797,10 +789,9 @@ Public Class Form1
                 x_pri_クリックしたセルの行 = 0
                 x_pri_クリックしたセルの列 = 0
 
-                Dim x_filename As String = OpenFileDialog1.FileName
                 Dim x_FILE1 As Integer = FreeFile()
                 x_1行のデータ = "" '空のファイルは空のデータ
-                FileOpen(x_FILE1, x_filename, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+                FileOpen(x_FILE1, OpenFileDialog1.FileName, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
                 Do Until EOF(x_FILE1) = True
                     x_1行のデータ = LineInput(x_FILE1)
                 Loop
@@ -832,9 +823,8 @@ Public Class Form1
         If x_DialogResult = Windows.Forms.DialogResult.OK Then
             x_1行のデータを作成_sub()
 
-            Dim x_filename As String = SaveFileDialog1.FileName
             Dim x_FILE1 As Integer = FreeFile()
-            FileOpen(x_FILE1, x_filename, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
+            FileOpen(x_FILE1, SaveFileDialog1.FileName, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
             Print(x_FILE1, x_1行のデータ)
             FileClose(x_FILE1)
         End If
@@ -850,9 +840,8 @@ Public Class Form1
             x_pri_クリックしたセルの行 = 0
             x_pri_クリックしたセルの列 = 0
 
-            Dim x_filename As String = x_pri_ファイル名
             Dim x_FILE1 As Integer = FreeFile()
-            FileOpen(x_FILE1, x_filename, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
+            FileOpen(x_FILE1, x_pri_ファイル名, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
             Do Until EOF(x_FILE1) = True
                 x_1行のデータ = LineInput(x_FILE1)
             Loop
