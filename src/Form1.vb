@@ -263,7 +263,7 @@ Public Class Form1
             End If
 
             Dim x_GIFの名前 As String = ""                                  '「.gif」の前の数字　（前の状態を記録）
-            Dim x_最後の列 As Integer                         'クリックしたその行にて最後にデータがある列の数
+            Dim x_最後の列 As Integer                                      'クリックしたその行にて最後にデータがある列の数
             Dim x_紐付け As String = Nothing
             Dim x_書き込む日付 As String = Format(x_pri_表示する日付(x_pri_クリックしたセルの列), "yyMMdd")
             For x_データの列 = 1 To x_pri_朝一台の2次元DATA.GetLength(1) - 1

@@ -93,7 +93,7 @@ Module Helpers
     End Function
 
     '--- modal boxes: each one that opens is noted in Asked and answered with the next of Answer's answers (none left: Cancel),
-'by its button of that name where it has one
+    'by its button of that name where it has one
     Public Asked As New List(Of String)
     Private ReadOnly Answers As New Queue(Of Tuple(Of DialogResult, String, FileDialog))
     <ThreadStatic> Private Answerer As Timer
